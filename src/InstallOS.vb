@@ -1,0 +1,3 @@
+Public Class InstallOS
+
+End Class

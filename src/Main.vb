@@ -1,8 +1,12 @@
 Public Class Main
 
+    ' The folder and file pattern that ListBox1 shows.
+    Private listedFolder As String = My.Settings.LibraryPath
+    Private listedExten As String = "*.zip"
+
     Private Sub Main_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ToolStripStatusLabel1.Text = "Library Path: " & My.Settings.LibraryPath
-        ToolStripStatusLabel2.Text = "Media Path: " & My.Settings.MediaPath & My.Settings.OnMediaLoc
+        ToolStripStatusLabel2.Text = "Media Path: " & IO.Path.Combine(My.Settings.MediaPath, My.Settings.OnMediaLoc)
         ComboBox1.Items.AddRange(IO.Directory.GetLogicalDrives)
         InstallCardOSToolStripMenuItem.Enabled = False
     End Sub
@@ -15,6 +19,8 @@ Public Class Main
 
         ' Cleared first so that switching nodes never mixes two listings.
         ListBox1.Items.Clear()
+        listedFolder = folderPath
+        listedExten = exten
 
         For Each foundFile As String In My.Computer.FileSystem.GetFiles( _
             folderPath, FileIO.SearchOption.SearchTopLevelOnly, exten)
@@ -23,7 +29,7 @@ Public Class Main
             Dim location As Long
 
             ' Search for beginning of actual name of file
-            location = InStrRev(foundFile, "\")
+            location = InStrRev(foundFile, IO.Path.DirectorySeparatorChar)
 
             ' Remove path name except for actual name
             foundFile = Mid(foundFile, location + 1)
@@ -48,12 +54,12 @@ Public Class Main
 
         ' Display both the index and value of the selected item.
         For Each foundFile As String In My.Computer.FileSystem.GetFiles( _
-                   My.Settings.LibraryPath, FileIO.SearchOption.SearchTopLevelOnly, "*.zip")
+                   listedFolder, FileIO.SearchOption.SearchTopLevelOnly, listedExten)
             Dim location As Long
             Dim stringName As String
 
             ' Search for beginning of actual name of file
-            location = InStrRev(foundFile, "\")
+            location = InStrRev(foundFile, IO.Path.DirectorySeparatorChar)
             stringName = foundFile
             ' Remove path name except for actual name
             foundFile = Mid(foundFile, location + 1)
@@ -62,8 +68,7 @@ Public Class Main
             foundFiles(i) = foundFile
 
             Dim selectedName As String = My.Settings.LibraryPath
-            ' The index is matched against a fresh enumeration of the library zips, so it names
-            ' the right file only when the list shows that same enumeration in the same order.
+            ' The index is matched against a fresh enumeration of the folder that the list shows.
             If i = selectedFile Then
 
                 Dim temp As String
@@ -79,7 +84,7 @@ Public Class Main
 
     Private Sub TreeView1_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect
         If TreeView1.SelectedNode.Name Is "Node8" Then 'Media for ROMs
-            ListFiles(My.Settings.MediaPath, "*.nds")
+            ListFiles(IO.Path.Combine(My.Settings.MediaPath, My.Settings.OnMediaLoc), "*.nds")
             Button1.Text = "Backup ROMs"
             ' ROMs on the card are listed for viewing only, so sending is turned off here.
             Button1.Enabled = False
@@ -94,7 +99,7 @@ Public Class Main
             Button1.Enabled = True
         End If
         If TreeView1.SelectedNode.Name Is "Node2" Then 'Media for saves
-            ListFiles(My.Settings.MediaPath, "*.sav")
+            ListFiles(IO.Path.Combine(My.Settings.MediaPath, My.Settings.OnMediaLoc), "*.sav")
             Button1.Text = "Backup Saves"
             Button1.Enabled = True
         End If
@@ -110,9 +115,7 @@ Public Class Main
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
         If TreeView1.SelectedNode.Name Is "Node2" Then 'Copy saves to PC
             For Each saveSel As String In ListBox1.SelectedItems
-                ' List items are bare file names, so SavePath must end with a path separator for
-                ' the names to join into a valid path.
-                My.Computer.FileSystem.CopyFile(My.Settings.MediaPath & My.Settings.OnMediaLoc & saveSel, My.Settings.SavePath & saveSel, True)
+                My.Computer.FileSystem.CopyFile(IO.Path.Combine(My.Settings.MediaPath, My.Settings.OnMediaLoc, saveSel), IO.Path.Combine(My.Settings.SavePath, saveSel), True)
             Next
             MessageBox.Show("Your selected saves have been backed up to the computer!")
         End If
@@ -121,19 +124,17 @@ Public Class Main
                 ' Each archive is copied to the same ".\rom" file with overwrite on, so archives
                 ' are handled one at a time, and each step waits for the tool before the next one
                 ' reads its output.
-                My.Computer.FileSystem.CopyFile(My.Settings.LibraryPath & "\" & romSel, ".\rom", True)
+                My.Computer.FileSystem.CopyFile(IO.Path.Combine(My.Settings.LibraryPath, romSel), ".\rom", True)
                 ' The 7-Zip "e" command extracts without folder structure, so the extracted files
                 ' land directly in the working directory.
                 Process.Start(".\7za.exe", "e rom").WaitForExit()
-                romSel.Split("."c)
-                romSel = romSel & ".nds"
-                Process.Start(".\tinytrimmercli.exe", "-f" & romSel).WaitForExit()
-                ' Every .nds file under the working directory, including subfolders, is moved to
-                ' the card, not only the one just extracted.
+                romSel = IO.Path.ChangeExtension(romSel, ".nds")
+                Process.Start(".\tinytrimmercli.exe", "-f""" & romSel & """").WaitForExit()
+                ' Only the ROM just extracted and trimmed is moved to the card.
                 For Each ndsfile In My.Computer.FileSystem.GetFiles( _
-                    ".\", FileIO.SearchOption.SearchAllSubDirectories, "*.nds")
+                    ".\", FileIO.SearchOption.SearchTopLevelOnly, romSel)
                     Dim fileinfo As New System.IO.FileInfo(ndsfile)
-                    My.Computer.FileSystem.MoveFile(ndsfile, My.Settings.MediaPath & My.Settings.OnMediaLoc & fileinfo.Name, FileIO.UIOption.AllDialogs)
+                    My.Computer.FileSystem.MoveFile(ndsfile, IO.Path.Combine(My.Settings.MediaPath, My.Settings.OnMediaLoc, fileinfo.Name), FileIO.UIOption.AllDialogs)
                 Next
                 ' Removes the temporary "rom" copy so the next archive starts from a fresh copy.
                 For Each nursefile In My.Computer.FileSystem.GetFiles( _
@@ -146,7 +147,7 @@ Public Class Main
         End If
         If TreeView1.SelectedNode.Name = "Node4" Then 'Copy saves to media
             For Each saveSel As String In ListBox1.SelectedItems
-                My.Computer.FileSystem.CopyFile(My.Settings.SavePath & saveSel, My.Settings.MediaPath & My.Settings.OnMediaLoc & saveSel, True)
+                My.Computer.FileSystem.CopyFile(IO.Path.Combine(My.Settings.SavePath, saveSel), IO.Path.Combine(My.Settings.MediaPath, My.Settings.OnMediaLoc, saveSel), True)
             Next
             MessageBox.Show("The selected saves have been sent to your device!")
         End If
@@ -154,9 +155,9 @@ Public Class Main
 
 
     Private Sub ComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
-        ' The stored MediaPath is the chosen drive root, such as "E:\", followed by OnMediaLoc.
-        My.Settings.MediaPath = ComboBox1.SelectedItem.ToString & My.Settings.OnMediaLoc
-        ToolStripStatusLabel2.Text = "Media Path: " & My.Settings.MediaPath
+        ' The stored MediaPath is the chosen drive root, such as "E:\"; the card's folder is OnMediaLoc in it.
+        My.Settings.MediaPath = ComboBox1.SelectedItem.ToString
+        ToolStripStatusLabel2.Text = "Media Path: " & IO.Path.Combine(My.Settings.MediaPath, My.Settings.OnMediaLoc)
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ExitToolStripMenuItem.Click

@@ -116,6 +116,7 @@ Public Class Main
         If TreeView1.SelectedNode.Name Is "Node2" Then 'Copy saves to PC
             For Each saveSel As String In ListBox1.SelectedItems
                 My.Computer.FileSystem.CopyFile(IO.Path.Combine(My.Settings.MediaPath, My.Settings.OnMediaLoc, saveSel), IO.Path.Combine(My.Settings.SavePath, saveSel), True)
+                LogWindow.Add(IO.Path.Combine(My.Settings.MediaPath, My.Settings.OnMediaLoc, saveSel), IO.Path.Combine(My.Settings.SavePath, saveSel))
             Next
             MessageBox.Show("Your selected saves have been backed up to the computer!")
         End If
@@ -125,6 +126,7 @@ Public Class Main
                 ' are handled one at a time, and each step waits for the tool before the next one
                 ' reads its output.
                 My.Computer.FileSystem.CopyFile(IO.Path.Combine(My.Settings.LibraryPath, romSel), ".\rom", True)
+                LogWindow.Add(IO.Path.Combine(My.Settings.LibraryPath, romSel), ".\rom")
                 ' The 7-Zip "e" command extracts without folder structure, so the extracted files
                 ' land directly in the working directory.
                 Process.Start(".\7za.exe", "e rom").WaitForExit()
@@ -135,6 +137,7 @@ Public Class Main
                     ".\", FileIO.SearchOption.SearchTopLevelOnly, romSel)
                     Dim fileinfo As New System.IO.FileInfo(ndsfile)
                     My.Computer.FileSystem.MoveFile(ndsfile, IO.Path.Combine(My.Settings.MediaPath, My.Settings.OnMediaLoc, fileinfo.Name), FileIO.UIOption.AllDialogs)
+                    LogWindow.Add(ndsfile, IO.Path.Combine(My.Settings.MediaPath, My.Settings.OnMediaLoc, fileinfo.Name))
                 Next
                 ' Removes the temporary "rom" copy so the next archive starts from a fresh copy.
                 For Each nursefile In My.Computer.FileSystem.GetFiles( _
@@ -148,6 +151,7 @@ Public Class Main
         If TreeView1.SelectedNode.Name = "Node4" Then 'Copy saves to media
             For Each saveSel As String In ListBox1.SelectedItems
                 My.Computer.FileSystem.CopyFile(IO.Path.Combine(My.Settings.SavePath, saveSel), IO.Path.Combine(My.Settings.MediaPath, My.Settings.OnMediaLoc, saveSel), True)
+                LogWindow.Add(IO.Path.Combine(My.Settings.SavePath, saveSel), IO.Path.Combine(My.Settings.MediaPath, My.Settings.OnMediaLoc, saveSel))
             Next
             MessageBox.Show("The selected saves have been sent to your device!")
         End If

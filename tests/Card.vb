@@ -37,13 +37,13 @@ Public MustInherit Class Card
         End Using
     End Sub
 
-    ' Runs the action, answers each message box with the button named, and returns their texts.
+    ' Runs the action, answers each message box with the button named or else OK, and returns their texts.
     Protected Shared Function Boxes(action As Action, Optional button As String = "OK") As List(Of String)
         Dim texts As New List(Of String)
         WhileModal(action,
             Sub(box)
                 texts.Add(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
-                box.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
+                box.Controls.OfType(Of Button).First(Function(b) {button, "OK"}.Contains(b.Text.Replace("&", ""))).PerformClick()
             End Sub)
         Return texts
     End Function

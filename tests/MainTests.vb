@@ -114,6 +114,62 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub SettingsOkStoresWhatWasTypedAndCancelDoesNot()
+        Dim chosen = Path.Combine(Root, "chosen")
+        Directory.CreateDirectory(chosen)
+        Put(chosen, "x.zip")
+        For Each button In {"Cancel_Button", "OK_Button"}
+            WhileModal(AddressOf Window.SettingsToolStripMenuItem.PerformClick,
+                Sub(dialog)
+                    Dim settings = DirectCast(dialog, Settings)
+                    settings.TextBox1.Text = chosen
+                    settings.CheckBox1.Checked = False
+                    DirectCast(settings.Controls(button), Button).PerformClick()
+                End Sub)
+            Assert.Equal(button = "OK_Button", My.Settings.LibraryPath = chosen)
+            Assert.NotEqual(button = "OK_Button", My.Settings.showwarn)
+        Next
+        Choose("Node6")
+        Assert.Equal({"x.zip"}, Listed())
+    End Sub
+
+    <Fact>
+    Public Sub AboutShowsNameAndVersionAndOkClosesIt()
+        Dim shown As About = Nothing, texts As String() = Nothing
+        WhileModal(AddressOf Window.AboutToolStripMenuItem.PerformClick,
+            Sub(dialog)
+                shown = DirectCast(dialog, About)
+                texts = {shown.Label1.Text, shown.Label2.Text}
+                shown.OKButton.PerformClick()
+            End Sub)
+        Assert.Equal({"Brisanix's NDS Rom Manager", "Version " & GetType(Main).Assembly.GetName().Version.ToString}, texts)
+        Assert.False(shown.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub LogHoldsALineForEachSaveSent()
+        Put(Saves, "a.sav", "b.sav")
+        Choose("Node4")
+        SelectItems("a.sav", "b.sav")
+        Boxes(AddressOf Window.Button1.PerformClick)
+        Window.ShowLogWindowToolStripMenuItem.PerformClick()
+        Dim lines = My.Forms.LogWindow.TextBox1.Lines
+        Assert.Contains(Path.Combine(Saves, "a.sav") & " -> " & Path.Combine(Games, "a.sav"), lines)
+        Assert.Contains(Path.Combine(Saves, "b.sav") & " -> " & Path.Combine(Games, "b.sav"), lines)
+    End Sub
+
+    <Fact>
+    Public Sub FormatEmptiesAStandInCardOnYesOnly()
+        Put(Media, ".sdcard", "a.nds")
+        Window.FormatSDCardToolStripMenuItem.PerformClick()
+        My.Forms.FormatCard.ComboBox1.Text = Media
+        Assert.Single(Boxes(AddressOf My.Forms.FormatCard.Button1.PerformClick, "No"))
+        Assert.Equal(3, Directory.GetFileSystemEntries(Media).Length)
+        Assert.Equal(Media & " has been formatted!", Boxes(AddressOf My.Forms.FormatCard.Button1.PerformClick, "Yes")(1))
+        Assert.Equal({Path.Combine(Media, ".sdcard")}, Directory.GetFileSystemEntries(Media))
+    End Sub
+
+    <Fact>
     Public Sub ChoosingADriveSetsTheCard()
         Window.ComboBox1.SelectedIndex = 0
         Assert.Equal(Window.ComboBox1.Items(0), My.Settings.MediaPath)

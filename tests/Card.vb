@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' Folders that a test makes for the library, the card and the saves, with My.Settings pointed at them,
 ' and a way to answer the modal boxes that the forms open.
 Public MustInherit Class Card

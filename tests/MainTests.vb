@@ -1,5 +1,3 @@
-Imports System.IO.Compression
-
 Public Class MainTests
     Inherits Card
 

@@ -49,18 +49,18 @@ Public Class Main
 
         ' SelectedIndex is -1 when nothing is selected, so no index matches and no message is
         ' shown.
-        Dim selectedFile As Integer = ListBox1.SelectedIndex
+        Dim selectedIndex As Integer = ListBox1.SelectedIndex
         Dim i As Integer = 0
 
         ' Display both the index and value of the selected item.
         For Each foundFile As String In My.Computer.FileSystem.GetFiles( _
                    listedFolder, FileIO.SearchOption.SearchTopLevelOnly, listedExten)
             Dim location As Long
-            Dim stringName As String
+            Dim filePath As String
 
             ' Search for beginning of actual name of file
             location = InStrRev(foundFile, IO.Path.DirectorySeparatorChar)
-            stringName = foundFile
+            filePath = foundFile
             ' Remove path name except for actual name
             foundFile = Mid(foundFile, location + 1)
 
@@ -69,10 +69,10 @@ Public Class Main
 
             Dim selectedName As String = My.Settings.LibraryPath
             ' The index is matched against a fresh enumeration of the folder that the list shows.
-            If i = selectedFile Then
+            If i = selectedIndex Then
 
                 Dim temp As String
-                temp = My.Computer.FileSystem.GetFileInfo(stringName).ToString
+                temp = My.Computer.FileSystem.GetFileInfo(filePath).ToString
 
                 MessageBox.Show(foundFiles(i) & "    " & temp)
 
@@ -140,9 +140,9 @@ Public Class Main
                     LogWindow.Add(ndsfile, IO.Path.Combine(My.Settings.MediaPath, My.Settings.OnMediaLoc, fileinfo.Name))
                 Next
                 ' Removes the temporary "rom" copy so the next archive starts from a fresh copy.
-                For Each nursefile In My.Computer.FileSystem.GetFiles( _
+                For Each romfile In My.Computer.FileSystem.GetFiles( _
                     ".\", FileIO.SearchOption.SearchTopLevelOnly, "rom")
-                    My.Computer.FileSystem.DeleteFile(nursefile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                    My.Computer.FileSystem.DeleteFile(romfile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
                 Next
 
             Next

@@ -25,7 +25,6 @@ Public Class Main
         For Each foundFile As String In My.Computer.FileSystem.GetFiles( _
             folderPath, FileIO.SearchOption.SearchTopLevelOnly, exten)
 
-            Dim i As Integer = 0
             Dim location As Long
 
             ' Search for beginning of actual name of file
@@ -36,9 +35,6 @@ Public Class Main
 
             ' Populate listbox with files
             ListBox1.Items.Add(foundFile)
-            Dim foundFiles(9999) As String
-            foundFiles(i) = foundFile
-            i = i + 1
         Next foundFile
 
     End Sub
@@ -64,17 +60,10 @@ Public Class Main
             ' Remove path name except for actual name
             foundFile = Mid(foundFile, location + 1)
 
-            Dim foundFiles(9999) As String
-            foundFiles(i) = foundFile
-
-            Dim selectedName As String = My.Settings.LibraryPath
             ' The index is matched against a fresh enumeration of the folder that the list shows.
             If i = selectedIndex Then
 
-                Dim temp As String
-                temp = My.Computer.FileSystem.GetFileInfo(filePath).ToString
-
-                MessageBox.Show(foundFiles(i) & "    " & temp)
+                MessageBox.Show(foundFile & "    " & My.Computer.FileSystem.GetFileInfo(filePath).ToString)
 
             End If
 
